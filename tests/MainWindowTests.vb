@@ -1,0 +1,59 @@
+Imports OBVOTIX.Connection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class MainWindowTests
+
+    <Fact>
+    Public Sub StartShowsSignonWithGoBelowTheLoginBox()
+        Using main = Shown(Of frmMain)()
+            Assert.EndsWith(GetType(frmMain).Assembly.GetName().Version.ToString(), main.Text)
+            Assert.Equal(1, main.Signon.LoginPanel.GetRow(main.cmdGo))
+            Assert.True(main.cmdGo.Top >= main.Signon.LoginBox.Bottom)
+            Assert.False(main.cmdGo.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SignonRefusesWrongPasswordThenTheUnlicensedProgramCloses()
+        Using main = Shown(Of frmMain)()
+            Dim boxes = main.Signon.LoginBox.Controls.OfType(Of TextBox)().ToArray()
+            Dim login = main.Signon.LoginBox.Controls.OfType(Of Button)().Single()
+            boxes(0).Text = "BAILIFF"
+            boxes(1).Text = "wrong"
+            Assert.Equal({"AS400"}, MessagesOf(AddressOf login.PerformClick))
+            Assert.False(main.IsDisposed)
+            Assert.False(main.cmdGo.Enabled)
+
+            boxes(1).Text = "court"
+            Assert.Equal({"License"}, MessagesOf(AddressOf login.PerformClick))
+            Assert.True(main.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SilentOpenFailsWithoutMessageOrUser()
+        Dim AS400 As New Database(False)
+        Assert.Empty(MessagesOf(Sub() Assert.False(AS400.Open("", "", True))))
+        Assert.Null(AS400.UserID)
+    End Sub
+
+    <Fact>
+    Public Sub SendAddsAPendingEntryForTheUserEachTime()
+        Dim AS400 As New Database(True)
+        Assert.True(AS400.Open("BAILIFF", "court", True))
+        Dim entries = Function() As Integer
+                          Using cmd As New Odbc.OdbcCommand("SELECT COUNT(*) FROM pending_entries WHERE user_id = ?", AS400.Connection)
+                              cmd.Parameters.AddWithValue("user_id", AS400.UserID)
+                              Return CInt(cmd.ExecuteScalar())
+                          End Using
+                      End Function
+        Dim before = entries()
+        Dim attendance As New Attendance()
+        attendance.Send(AS400.UserID)
+        attendance.Send(AS400.UserID)
+        Assert.Equal(before + 2, entries())
+        AS400.Close()
+    End Sub
+
+End Class
