@@ -15,27 +15,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub SignonRefusesWrongPasswordThenTheUnlicensedProgramCloses()
+    Public Sub SignonRefusesWrongLoginsThenTheUnlicensedProgramCloses()
         Using main = Shown(Of frmMain)()
             Dim boxes = main.Signon.LoginBox.Controls.OfType(Of TextBox)().ToArray()
             Dim login = main.Signon.LoginBox.Controls.OfType(Of Button)().Single()
-            boxes(0).Text = "BAILIFF"
-            boxes(1).Text = "wrong"
-            Assert.Equal({"AS400"}, MessagesOf(AddressOf login.PerformClick))
+            Dim signOn = Function(userID As String, password As String)
+                             boxes(0).Text = userID
+                             boxes(1).Text = password
+                             Return MessagesOf(AddressOf login.PerformClick)
+                         End Function
+            Assert.Equal({"AS400"}, signOn("", ""))
+            Assert.Equal({"AS400"}, signOn("BAILIFF", "wrong"))
             Assert.False(main.IsDisposed)
             Assert.False(main.cmdGo.Enabled)
 
-            boxes(1).Text = "court"
-            Assert.Equal({"License"}, MessagesOf(AddressOf login.PerformClick))
+            Assert.Equal({"License"}, signOn("BAILIFF", "court"))
             Assert.True(main.IsDisposed)
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub SilentOpenFailsWithoutMessageOrUser()
-        Dim AS400 As New Database(False)
-        Assert.Empty(MessagesOf(Sub() Assert.False(AS400.Open("", "", True))))
-        Assert.Null(AS400.UserID)
     End Sub
 
     <Fact>

@@ -13,7 +13,3 @@ Public Class OBVOTIXRadioButton
         container.Add(Me)
     End Sub
 End Class
-
-Public Class LoginEventArgs
-    Inherits EventArgs
-End Class

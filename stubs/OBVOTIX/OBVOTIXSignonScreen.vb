@@ -126,8 +126,14 @@ Public Class OBVOTIXSignonScreen
         MyBase.OnPaint(e)
         If Not mDrawSessionTools Then Return
         Dim user = If(Database Is Nothing, Environment.UserName, Database.UserID)
-        e.Graphics.DrawString(Application.ProductName, New Font(Font, FontStyle.Bold), Brushes.Black, 4, 4)
+        Using bold As New Font(Font, FontStyle.Bold)
+            e.Graphics.DrawString(Application.ProductName, bold, Brushes.Black, 4, 4)
+        End Using
         e.Graphics.DrawString("Workstation User: " & user, Font, Brushes.Black, 4, 24)
         e.Graphics.DrawString("Workstation ID: " & Environment.MachineName, Font, Brushes.Black, 4, 40)
     End Sub
+End Class
+
+Public Class LoginEventArgs
+    Inherits EventArgs
 End Class
