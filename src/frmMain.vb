@@ -98,10 +98,10 @@ Partial Friend Class frmMain
         ' Reduce the size of the login box so we can fit the control below 
         ' it without increasing the height of the form.
         With Signon.LoginBox
-            ' The box gives up the control's height less its vertical padding, so the form keeps
-            ' its height. A 23-pixel button with a vertical padding of 4 takes 19 pixels from the
+            ' The box gives up the control's height plus its vertical margin, so the form keeps
+            ' its height. A 23-pixel button with a vertical margin of 6 takes 29 pixels from the
             ' box.
-            .Height -= ctrl.Height - ctrl.Padding.Vertical
+            .Height -= ctrl.Height + ctrl.Margin.Vertical
         End With
 
         ' Lock the height of the login box to its current height.

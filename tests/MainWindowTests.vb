@@ -6,10 +6,13 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub StartShowsSignonWithGoBelowTheLoginBox()
+        Dim boxHeight = New OBVOTIX.OBVOTIXSignonScreen().LoginBox.Height
         Using main = Shown(Of frmMain)()
             Assert.EndsWith(GetType(frmMain).Assembly.GetName().Version.ToString(), main.Text)
             Assert.Equal(1, main.Signon.LoginPanel.GetRow(main.cmdGo))
             Assert.True(main.cmdGo.Top >= main.Signon.LoginBox.Bottom)
+            ' Go with its margin fits in the room the box gave up.
+            Assert.True(main.cmdGo.Bottom + main.cmdGo.Margin.Bottom <= main.Signon.LoginBox.Top + boxHeight + main.Signon.LoginBox.Margin.Bottom)
             Assert.False(main.cmdGo.Enabled)
         End Using
     End Sub
