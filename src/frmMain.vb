@@ -1,4 +1,3 @@
-Imports System.Security.Permissions
 Imports System.Windows.Forms
 Imports OBVOTIX.App
 Imports OBVOTIX.Connection
